@@ -111,6 +111,13 @@ Public Class Form1
     End Sub
 
 
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        '左ボタンが押された位置を覚える
+        If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
+            mousePoint = New Point(e.X, e.Y)
+        End If
+    End Sub
+
     ''' <summary>
     ''' The form moves by the pointer's offset from mousePoint: with mousePoint at (10, 10) and the
     ''' pointer at (15, 12), it shifts 5 right and 2 down.

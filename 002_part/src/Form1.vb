@@ -118,6 +118,14 @@ Public Class Form1
         End If
     End Sub
 
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' Remembers where the left button was pressed, so Form1_MouseMove can move the window by
+        ' the pointer's offset from it.
+        If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
+            mousePoint = New Point(e.X, e.Y)
+        End If
+    End Sub
+
     Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         ' Bitwise test, so the drag still works while other buttons are held with the left one.
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
