@@ -90,11 +90,13 @@ Public Class Form1
         'ＰＮＧファイルのタイトルバー色と合わせる
         myAppPath = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
         ' Only the first line of url.txt in the program folder is read, using the system code
-        ' page, and it replaces the address set in the designer.
-        Dim sr As New System.IO.StreamReader(myAppPath & "\url.txt", System.Text.Encoding.Default)
-        txtURL.Text = Trim(sr.ReadLine())               '1行目を読み込む
-        sr.Close()
-        sr.Dispose()
+        ' page, and it replaces the address set in the designer; without the file, that address stays.
+        If System.IO.File.Exists(myAppPath & "\url.txt") Then
+            Dim sr As New System.IO.StreamReader(myAppPath & "\url.txt", System.Text.Encoding.Default)
+            txtURL.Text = Trim(sr.ReadLine())               '1行目を読み込む
+            sr.Close()
+            sr.Dispose()
+        End If
         WebBrowser1.Navigate(txtURL.Text)               ' ＵＲＬへ移動
         ' The back color was set to this same yellow above, so every yellow area not covered by a
         ' control or image becomes see-through.

@@ -33,6 +33,16 @@ Public Class FormTests
             Assert.Equal(File.ReadLines(urlTxt).First().Trim(), form.txtURL.Text)
             AssertAddressBoxShown(form, False)
         End Using
+        ' Without url.txt the form still starts, keeps the designer's address and is see-through.
+        File.Move(urlTxt, urlTxt & ".moved")
+        Try
+            Using form = ShowForm()
+                Assert.Equal(New Form1().txtURL.Text, form.txtURL.Text)
+                Assert.False(form.TransparencyKey.IsEmpty)
+            End Using
+        Finally
+            File.Move(urlTxt & ".moved", urlTxt)
+        End Try
     End Sub
 
     <Fact>

@@ -95,14 +95,16 @@ Public Class Form1
         myAppPath = System.IO.Path.GetDirectoryName( _
             System.Reflection.Assembly.GetExecutingAssembly.Location)
 
-        ' Load throws if url.txt is missing beside the program. Only its first line is read, using
-        ' the system ANSI code page.
-        Dim fileReader As New _
-            System.IO.StreamReader(myAppPath & "\url.txt", _
-            System.Text.Encoding.Default)
-        txtURL.Text = Trim(fileReader.ReadLine)
-        fileReader.Close()
-        fileReader.Dispose()
+        ' If url.txt is missing beside the program, the designer's address stays. Only its first
+        ' line is read, using the system ANSI code page.
+        If System.IO.File.Exists(myAppPath & "\url.txt") Then
+            Dim fileReader As New _
+                System.IO.StreamReader(myAppPath & "\url.txt", _
+                System.Text.Encoding.Default)
+            txtURL.Text = Trim(fileReader.ReadLine)
+            fileReader.Close()
+            fileReader.Dispose()
+        End If
 
         WebBrowser1.Navigate(txtURL.Text)
         ' Any part of the form painted exactly Blue is drawn transparent.
